@@ -43,9 +43,8 @@ Public Class Form1
 
     Private Function LocalizarArquivos(ByVal diretorio As String, recursive As SearchOption, ByVal ext As String, ByVal palavra_no_nome_do_arquivo As String) As List(Of FileInfo)
         ' Leading "*" is stripped and re-added, so "*.txt" and ".txt" both become "*.txt", and
-        ' "txt" becomes "*txt". The name test is case-insensitive and runs on the full path, so
-        ' folder names in the path can match too.
-        Return Directory.GetFiles(diretorio, "*" & If(ext.StartsWith("*"), ext.Substring(1), ext), recursive).Where(Function(a) a.ToLower.Contains(palavra_no_nome_do_arquivo.ToLower)).Select(Function(p) New FileInfo(p)).ToList
+        ' "txt" becomes "*txt". The name test is case-insensitive and runs on the file's name only.
+        Return Directory.GetFiles(diretorio, "*" & If(ext.StartsWith("*"), ext.Substring(1), ext), recursive).Where(Function(a) Path.GetFileName(a).ToLower.Contains(palavra_no_nome_do_arquivo.ToLower)).Select(Function(p) New FileInfo(p)).ToList
     End Function
 
 End Class
